@@ -43,30 +43,36 @@ Public Class FTestDB
         ParametroConexion()
 
         MiConexion.Open()
-        Dim TBTMP As New DataTable
+        ' Closing the connection in Finally lets a later load open it again after a failed one.
+        Try
+            Dim TBTMP As New DataTable
 
-        MiComando = MiConexion.CreateCommand()
-        MiComando.CommandType = CommandType.Text
-        MiComando.CommandText = "SELECT * FROM " & NombreTablaEnDB
-        Dim Resultado As OleDbDataReader = MiComando.ExecuteReader()
+            MiComando = MiConexion.CreateCommand()
+            MiComando.CommandType = CommandType.Text
+            MiComando.CommandText = "SELECT * FROM " & NombreTablaEnDB
+            Dim Resultado As OleDbDataReader = MiComando.ExecuteReader()
 
-        For i = 0 To Resultado.FieldCount - 1
-            ' Columns added by name alone are String columns, so this path stores every value as
-            ' text.
-            TBTMP.Columns.Add(Resultado.GetName(i))
-        Next
-        TBTMP.TableName = NombreTablaEnDB
+            For i = 0 To Resultado.FieldCount - 1
+                ' Columns added by name alone are String columns, so this path stores every value as
+                ' text.
+                TBTMP.Columns.Add(Resultado.GetName(i))
+            Next
+            TBTMP.TableName = NombreTablaEnDB
 
-        Do While Resultado.Read()
-            ' Only the first three fields of each row are copied. A table with fewer than three
-            ' columns throws here, and any extra columns are left empty.
-            TBTMP.Rows.Add(Resultado(0), Resultado(1), Resultado(2))
-        Loop
+            Do While Resultado.Read()
+                ' Every field of the row is copied, whatever the number of columns.
+                Dim Fila As DataRow = TBTMP.NewRow()
+                For i = 0 To Resultado.FieldCount - 1
+                    Fila(i) = Resultado(i)
+                Next
+                TBTMP.Rows.Add(Fila)
+            Loop
 
-        Resultado.Close()
-        MisDatos.Tables.Add(TBTMP)
-
-        MiConexion.Close()
+            Resultado.Close()
+            MisDatos.Tables.Add(TBTMP)
+        Finally
+            MiConexion.Close()
+        End Try
 
         MostrarDatos()
     End Sub

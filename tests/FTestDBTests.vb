@@ -49,11 +49,27 @@ Public Class FTestDBTests
         Assert.Equal("120", Control("TBTest").Text)
     End Sub
 
+    ' Changes the program's own copy of the database, beside the test assembly.
+    Private Sub Ejecutar(ByVal Instruccion As String)
+        Using Conexion As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MonStock2013.accdb"))
+            Conexion.Open()
+            Call New Mono.Data.Sqlite.SqliteCommand(Instruccion, Conexion).ExecuteNonQuery()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub CargarConDataReaderMuestraLaTabla()
         Pulsar("BCargarDataReader")
         Assert.Equal(Tabla, Filas())
         Assert.Equal("120", Control("TBTest").Text)
+        ' A fourth column is loaded too.
+        Ejecutar("ALTER TABLE TProduit ADD COLUMN Precio TEXT DEFAULT 'x'")
+        Try
+            Pulsar("BCargarDataReader")
+            Assert.EndsWith("5;Prunes;78;x", Filas())
+        Finally
+            Ejecutar("ALTER TABLE TProduit DROP COLUMN Precio")
+        End Try
     End Sub
 
     <Fact>
