@@ -102,8 +102,6 @@ Public Class FTestDB
     End Sub
 
     Private Sub CargarLaTablaConAdapter()
-        Dim R As Integer
-
         If MisDatos.Tables.Count > 0 Then
             MisDatos.Tables.Clear()
         End If
@@ -117,7 +115,7 @@ Public Class FTestDB
         Instrucion = "SELECT * FROM " & NombreTablaEnDB
         Adap = New OleDbDataAdapter(Instrucion, MiConexion)
         ' Fill opens the closed connection itself and closes it again afterwards.
-        R = Adap.Fill(TBTMP)
+        Adap.Fill(TBTMP)
 
         TBTMP.TableName = NombreTablaEnDB
         MisDatos.Tables.Add(TBTMP)
